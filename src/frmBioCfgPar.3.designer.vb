@@ -1,0 +1,50 @@
+Partial Class frmBioCfgPar
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cmdSetCfg_03 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_04 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_05 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_06 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_07 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_08 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_09 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_10 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_11 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_12 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_13 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_14 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_15 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_16 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_17 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_18 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_19 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_20 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_21 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_22 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_23 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_24 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_25 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_26 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_27 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_28 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_29 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_30 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_31 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_32 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_33 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_34 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_35 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_36 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_37 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_38 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_39 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_40 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_41 As System.Windows.Forms.Button
+    Public WithEvents cmdSetCfg_42 As System.Windows.Forms.Button
+    Public WithEvents lParCfg_01 As System.Windows.Forms.Label
+    Public WithEvents lParCfg_02 As System.Windows.Forms.Label
+    Public WithEvents lParCfg_03 As System.Windows.Forms.Label
+    Public WithEvents lParCfg_04 As System.Windows.Forms.Label
+    Public WithEvents lParCfg_05 As System.Windows.Forms.Label
+    Public WithEvents lParCfg_06 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmCALRAZOCfg
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents eParCfg_27 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_27 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_26 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_26 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_25 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_25 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_24 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_24 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_23 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_23 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_22 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_22 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_21 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_21 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_20 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_20 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_19 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_19 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_18 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_18 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_17 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_17 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_16 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_16 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_15 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_15 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_14 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_14 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_13 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_13 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_12 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_12 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_11 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_11 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_10 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_10 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_09 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_09 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_08 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_08 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_07 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_07 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_06 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_06 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_05 As System.Windows.Forms.TextBox
+End Class
