@@ -46,4 +46,16 @@ Partial Class frmCALRAZOCfg
     Public WithEvents eParCfg_06 As System.Windows.Forms.TextBox
     Public WithEvents cmdSetCfg_06 As System.Windows.Forms.Button
     Public WithEvents eParCfg_05 As System.Windows.Forms.TextBox
+    Public WithEvents eParCfg_28 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_28 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_29 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_29 As System.Windows.Forms.Button
+    Public WithEvents eParCfg_30 As System.Windows.Forms.TextBox
+    Public WithEvents cmdSetCfg_30 As System.Windows.Forms.Button
+    Public WithEvents cLabel_00 As System.Windows.Forms.Label
+    Public WithEvents cLabel_01 As System.Windows.Forms.Label
+    Public WithEvents cFrame_01 As System.Windows.Forms.GroupBox
+    Public WithEvents cSetSecurityLevel As System.Windows.Forms.Button
+    Public WithEvents eSecLevel As System.Windows.Forms.TextBox
+    Public WithEvents eSecPass As System.Windows.Forms.TextBox
 End Class

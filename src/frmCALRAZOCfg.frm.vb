@@ -17,7 +17,17 @@ Partial Class frmCALRAZOCfg
     Private Const INFO_PER1 As String = "1900"
     Private Const INFO_PER2 As String = "1910"
 
+    Private Const INI_MIS_LABEL As Integer = 285
+    Private Const INI_MIS_FRAME As Integer = 300
+    Private Const INI_MIS_TAB As Integer = 310
+    Private Const INI_MIS_CMD As Integer = 315
     Private Const INI_MIS_ERR As Integer = 335
+    Private Const INI_MIS_TIP_CMD As Integer = 345
+    Private Const INI_MIS_TIP_EDIT As Integer = 365
+    Private Const INI_MIS_PAR As Integer = 375
+    Private Const INI_MIS_TIP_PAR As Integer = 405
+
+    Private m_bEnButtons As Boolean
 
     Private frmDemo As frmDemoCALRAZO
 
@@ -419,7 +429,7 @@ Partial Class frmCALRAZOCfg
                 End If
             Else
                 ' The "&H" prefix makes Val in ShowParCfg parse the value as hex.
-                Dim sValPar As String = "&H" & EvvetiaLib01.Hex2(frmDemo.m_iGetCfgVal)
+                Dim sValPar As String = "&H" & KimLib01.Hex2(frmDemo.m_iGetCfgVal)
 
                 ShowParCfg(iNumBox, sValPar)
             End If

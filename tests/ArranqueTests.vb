@@ -1,0 +1,49 @@
+Imports Mono.Data.Sqlite
+
+''' <summary>
+''' Start (job 1) and the installation's name (job 7).
+''' </summary>
+Public Class ArranqueTests
+
+    <Fact>
+    Public Sub AlCargar_LeeLaInstalacionDeDalteTecIni()
+        gnINSTALACION = 0
+        Dim oForm As frmDemoCALRAZO = AbrirFormulario()
+        Try
+            Assert.Equal("Captura tarjetas Mifare", oForm.Text)
+            Assert.Equal(1, gnINSTALACION)
+        Finally
+            oForm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Button1_MuestraElNombreDeLaInstalacion()
+        Dim sDb As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "oracle.db")
+        File.Delete(sDb)
+        Using oCn As New SqliteConnection("Data Source=" & sDb)
+            oCn.Open()
+            Using oCmd As New SqliteCommand(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "INSTALACIONES.sql")), oCn)
+                oCmd.ExecuteNonQuery()
+            End Using
+            For Each oFila As Object() In {New Object() {1, "Polideportivo Municipal"}, New Object() {2, "Piscina Cubierta"}}
+                Using oCmd As New SqliteCommand("INSERT INTO INSTALACIONES (CodInstalacion, Nombre) VALUES (:cod, :nombre)", oCn)
+                    oCmd.Parameters.Add(New SqliteParameter(":cod", oFila(0)))
+                    oCmd.Parameters.Add(New SqliteParameter(":nombre", oFila(1)))
+                    oCmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+
+        Dim oForm As frmDemoCALRAZO = AbrirFormulario()
+        Try
+            Using oCont As New Contestador()
+                Lanzar(oForm.Button1, "OnClick")
+                Assert.Equal({"Polideportivo Municipal"}, oCont.Mensajes)
+            End Using
+        Finally
+            oForm.Close()
+        End Try
+    End Sub
+
+End Class
