@@ -8,13 +8,11 @@ Public Class ArranqueTests
     <Fact>
     Public Sub AlCargar_LeeLaInstalacionDeDalteTecIni()
         gnINSTALACION = 0
-        Dim oForm As frmDemoCALRAZO = AbrirFormulario()
-        Try
-            Assert.Equal("Captura tarjetas Mifare", oForm.Text)
-            Assert.Equal(1, gnINSTALACION)
-        Finally
-            oForm.Close()
-        End Try
+        ConFormulario(
+            Sub(oForm)
+                Assert.Equal("Captura tarjetas Mifare", oForm.Text)
+                Assert.Equal(1, gnINSTALACION)
+            End Sub)
     End Sub
 
     <Fact>
@@ -35,15 +33,13 @@ Public Class ArranqueTests
             Next
         End Using
 
-        Dim oForm As frmDemoCALRAZO = AbrirFormulario()
-        Try
-            Using oCont As New Contestador()
-                Lanzar(oForm.Button1, "OnClick")
-                Assert.Equal({"Polideportivo Municipal"}, oCont.Mensajes)
-            End Using
-        Finally
-            oForm.Close()
-        End Try
+        ConFormulario(
+            Sub(oForm)
+                Using oCont As New Contestador()
+                    Lanzar(oForm.Button1, "OnClick")
+                    Assert.Equal({"Polideportivo Municipal"}, oCont.Mensajes)
+                End Using
+            End Sub)
     End Sub
 
 End Class

@@ -11,16 +11,21 @@ Imports System.Threading
 Friend Module Ayuda
 
     ''' <summary>
-    ''' Under dotnet test the program's folder (Application.StartupPath, where leer_config looks
-    ''' for DalteTec.ini) is the test host's, so the shipped DalteTec.ini is put there first.
+    ''' Opens the main form as the program does, runs the test on it and closes it. Under
+    ''' dotnet test the program's folder (Application.StartupPath, where leer_config looks for
+    ''' DalteTec.ini) is the test host's, so the shipped DalteTec.ini is put there first.
     ''' </summary>
-    Function AbrirFormulario() As frmDemoCALRAZO
+    Sub ConFormulario(ByVal pPrueba As Action(Of frmDemoCALRAZO))
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DalteTec.ini"), Path.Combine(Application.StartupPath, "DalteTec.ini"), True)
         Dim oForm As New frmDemoCALRAZO()
-        oForm.Show()
-        Application.DoEvents()
-        Return oForm
-    End Function
+        Try
+            oForm.Show()
+            Application.DoEvents()
+            pPrueba(oForm)
+        Finally
+            oForm.Close()
+        End Try
+    End Sub
 
     ''' <summary>
     ''' Lets the form's messages run until the condition holds or the time is up.

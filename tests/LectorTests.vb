@@ -11,87 +11,79 @@ Public Class LectorTests
     <Fact>
     Public Sub TarjetaPresentada_LlegaANumeroTarjeta()
         Using oLinea As New LineaSerie()
-            Dim oForm As frmDemoCALRAZO = AbrirFormulario()
-            Try
-                oForm.cmdOpenCOM.PerformClick()
-                Assert.Contains("OpenPortCOM: OK", Lineas(oForm))
+            ConFormulario(
+                Sub(oForm)
+                    oForm.cmdOpenCOM.PerformClick()
+                    Assert.Contains("OpenPortCOM: OK", Lineas(oForm))
 
-                oLinea.Enviar(DEADBEEF)
-                Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "DEADBEEF"))
-                Assert.Contains(">>> Tarjeta: DEADBEEF", Lineas(oForm))
+                    oLinea.Enviar(DEADBEEF)
+                    Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "DEADBEEF"))
+                    Assert.Contains(">>> Tarjeta: DEADBEEF", Lineas(oForm))
 
-                oLinea.Enviar(C12345678)
-                Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "12345678"))
-            Finally
-                oForm.Close()
-            End Try
+                    oLinea.Enviar(C12345678)
+                    Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "12345678"))
+                End Sub)
         End Using
     End Sub
 
     <Fact>
     Public Sub TramaConCrcOLongitudMal_NoMuestraTarjeta()
         Using oLinea As New LineaSerie()
-            Dim oForm As frmDemoCALRAZO = AbrirFormulario()
-            Try
-                oForm.cmdOpenCOM.PerformClick()
-                ' The CRC byte is off by one.
-                oLinea.Enviar(2, &H90, 5, 4, &HDE, &HAD, &HBE, &HEF, &HD2, 3)
-                ' NA says four arguments where five come, with the CRC of the bytes sent.
-                oLinea.Enviar(2, &H90, 4, 4, &HDE, &HAD, &HBE, &HEF, &HD0, 3)
-                ' NA says six: the frame never completes and is dropped after its timeout.
-                oLinea.Enviar(2, &H90, 6, 4, &HDE, &HAD, &HBE, &HEF, &HD2, 3)
-                Esperar(Function() False, 1500)
-                Assert.DoesNotContain(Lineas(oForm), Function(s) s.Contains("Tarjeta"))
-                Assert.NotEqual("DEADBEEF", oForm.num_tarjeta.Text)
+            ConFormulario(
+                Sub(oForm)
+                    oForm.cmdOpenCOM.PerformClick()
+                    ' The CRC byte is off by one.
+                    oLinea.Enviar(2, &H90, 5, 4, &HDE, &HAD, &HBE, &HEF, &HD2, 3)
+                    ' NA says four arguments where five come, with the CRC of the bytes sent.
+                    oLinea.Enviar(2, &H90, 4, 4, &HDE, &HAD, &HBE, &HEF, &HD0, 3)
+                    ' NA says six: the frame never completes and is dropped after its timeout.
+                    oLinea.Enviar(2, &H90, 6, 4, &HDE, &HAD, &HBE, &HEF, &HD2, 3)
+                    Esperar(Function() False, 1500)
+                    Assert.DoesNotContain(Lineas(oForm), Function(s) s.Contains("Tarjeta"))
+                    Assert.NotEqual("DEADBEEF", oForm.num_tarjeta.Text)
 
-                ' A good frame after them is read.
-                oLinea.Enviar(C12345678)
-                Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "12345678"))
-            Finally
-                oForm.Close()
-            End Try
+                    ' A good frame after them is read.
+                    oLinea.Enviar(C12345678)
+                    Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "12345678"))
+                End Sub)
         End Using
     End Sub
 
     <Fact>
     Public Sub AbrirSinDispositivo_DaError()
         File.Delete("COM5")
-        Dim oForm As frmDemoCALRAZO = AbrirFormulario()
-        Try
-            oForm.cmdOpenCOM.PerformClick()
-            Assert.Equal({"OpenPortCOM: ERROR( 255)"}, Lineas(oForm))
-        Finally
-            oForm.Close()
-        End Try
+        ConFormulario(
+            Sub(oForm)
+                oForm.cmdOpenCOM.PerformClick()
+                Assert.Equal({"OpenPortCOM: ERROR( 255)"}, Lineas(oForm))
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub CerrarYAbrirDeNuevo_LeeLaSiguienteTarjeta()
         Using oLinea As New LineaSerie()
-            Dim oForm As frmDemoCALRAZO = AbrirFormulario()
-            Try
-                oForm.cmdOpenCOM.PerformClick()
-                oLinea.Enviar(DEADBEEF)
-                Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "DEADBEEF"))
-                oForm.cod_usuario.Text = "1002"
-                oForm.nombre_usuario.Text = "Jorge"
+            ConFormulario(
+                Sub(oForm)
+                    oForm.cmdOpenCOM.PerformClick()
+                    oLinea.Enviar(DEADBEEF)
+                    Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "DEADBEEF"))
+                    oForm.cod_usuario.Text = "1002"
+                    oForm.nombre_usuario.Text = "Jorge"
 
-                oForm.cmdCloseCOM.PerformClick()
-                Assert.Equal("ClosePort: OK", Lineas(oForm).Last())
-                Assert.Equal("", oForm.num_tarjeta.Text & oForm.cod_usuario.Text & oForm.nombre_usuario.Text)
+                    oForm.cmdCloseCOM.PerformClick()
+                    Assert.Equal("ClosePort: OK", Lineas(oForm).Last())
+                    Assert.Equal("", oForm.num_tarjeta.Text & oForm.cod_usuario.Text & oForm.nombre_usuario.Text)
 
-                ' A card presented while the port is closed is not taken, then or later.
-                oLinea.Enviar(C12345678)
-                Esperar(Function() False, 500)
-                oForm.cmdOpenCOM.PerformClick()
-                Esperar(Function() False, 500)
-                Assert.DoesNotContain(Lineas(oForm), Function(s) s.Contains("12345678"))
+                    ' A card presented while the port is closed is not taken, then or later.
+                    oLinea.Enviar(C12345678)
+                    Esperar(Function() False, 500)
+                    oForm.cmdOpenCOM.PerformClick()
+                    Esperar(Function() False, 500)
+                    Assert.DoesNotContain(Lineas(oForm), Function(s) s.Contains("12345678"))
 
-                oLinea.Enviar(DEADBEEF)
-                Assert.True(Esperar(Function() Lineas(oForm).Last() = ">>> Tarjeta: DEADBEEF"))
-            Finally
-                oForm.Close()
-            End Try
+                    oLinea.Enviar(DEADBEEF)
+                    Assert.True(Esperar(Function() Lineas(oForm).Last() = ">>> Tarjeta: DEADBEEF"))
+                End Sub)
         End Using
     End Sub
 
