@@ -25,8 +25,10 @@ Namespace KNet
         Private Const POLLIN As Short = 1
         Private Const TCIFLUSH As Integer = 0
 
+        ''' <summary>
+        ''' The open device; its reader stops and closes it once this no longer names it.
+        ''' </summary>
         Private m_oStream As FileStream
-        Private m_oReader As Thread
 
         ''' <summary>
         ''' sSettings is "port,baud,parity,bits,stop", as in "5,9600,n,8,1". Answers 0 once the
@@ -38,9 +40,9 @@ Namespace KNet
             tcflush(oStream.SafeFileHandle.DangerousGetHandle().ToInt32(), TCIFLUSH)
             Disconnect()
             m_oStream = oStream
-            m_oReader = New Thread(AddressOf ReadLoop)
-            m_oReader.IsBackground = True
-            m_oReader.Start(oStream)
+            Dim oReader As New Thread(AddressOf ReadLoop)
+            oReader.IsBackground = True
+            oReader.Start(oStream)
             Return 0
         End Function
 
@@ -49,7 +51,6 @@ Namespace KNet
         ''' </summary>
         Public Sub Disconnect()
             m_oStream = Nothing
-            m_oReader = Nothing
         End Sub
 
         Private Sub ReadLoop(ByVal oState As Object)
