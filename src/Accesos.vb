@@ -40,11 +40,16 @@ Public Module Accesos
         vSql = "SELECT Nombre FROM INSTALACIONES WHERE CodInstalacion = :CodInstalacion"
         cm = New OracleCommand(vSql, Conexion)
         cm.CommandType = CommandType.Text
-        cm.Parameters.Add("CodInstalacion", gnINSTALACION)
+        cm.Parameters.Add("CodInstalacion", CodInstalacion)
         dr = cm.ExecuteReader
-        dr.Read()
+        Try
+            dr.Read()
 
-        Return dr("Nombre").ToString
+            Return dr("Nombre").ToString
+        Finally
+            dr.Close()
+            Conexion.Close()
+        End Try
     End Function
 
    

@@ -75,6 +75,11 @@ Partial Public Class frmBioCfgPar
         frmDemo.Visible = True
         '---------------------------------------------------------
     End Sub
+    Private Sub m_oTimer_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles m_oTimer.Elapsed
+        If m_iTimeOut <> 0 Then
+            m_iTimeOut -= 1
+        End If
+    End Sub
     Private Sub cmdGetCfg_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGetCfg.Click
         Dim ret As Byte
         Dim BioIP_0 As Byte
@@ -101,17 +106,19 @@ Partial Public Class frmBioCfgPar
         Else
             ret = frmDemo.BioKSP.GetFirmwareVersion3(BioIP_0, BioIP_1)
         End If
-        ' Exits only when the version string is non-empty or m_iGetConfigParam is nonzero.
-        ' DoEvents keeps messages flowing so those values can change while waiting. There is no
-        ' time limit, so the loop spins for as long as neither changes.
-        Do While (frmDemo.m_sFWVersion = "") And (frmDemo.m_iGetConfigParam = 0)
+        ' Waits only when the request was sent (ret 0), and exits when the version string is
+        ' non-empty, m_iGetConfigParam is nonzero or m_iTimeOut runs out. DoEvents keeps messages
+        ' flowing so those values can change while waiting.
+        m_iTimeOut = 20
+        Do While (ret = 0) And (frmDemo.m_sFWVersion = "") And (frmDemo.m_iGetConfigParam = 0) And (m_iTimeOut <> 0)
             System.Windows.Forms.Application.DoEvents()
+            System.Threading.Thread.Sleep(1)
         Loop
         lInfoEquip.Text = ConvVerFW(frmDemo.m_sFWVersion) & " - ver. " & frmDemo.m_sFWVersion
         '---------------------------------------------------------
         For iParam = 1 To 35
             ' Cleared before every request so the wait loop blocks until the reply for this
-            ' parameter arrives.
+            ' parameter arrives or m_iTimeOut runs out.
             frmDemo.m_iGetConfigParam = 0
             If frmDemo.m_bUseBioNet Then
                 ret = frmDemo.BioNET.GetConfig(CByte(iParam))
@@ -125,8 +132,10 @@ Partial Public Class frmBioCfgPar
             ' error.
             If ret = 0 Then
 
-                Do While (frmDemo.m_iGetConfigParam = 0)
+                m_iTimeOut = 20
+                Do While (frmDemo.m_iGetConfigParam = 0) And (m_iTimeOut <> 0)
                     System.Windows.Forms.Application.DoEvents()
+                    System.Threading.Thread.Sleep(1)
                 Loop
 
                 ' The reply must echo the parameter just requested. A mismatch jumps to the same
@@ -237,10 +246,12 @@ ErrOnGetCfg:
             SetTextStatus("GetConfigNet[" & Str(iParamBMnet) & "]: " & ret)
             If ret = 0 Then
 
-                ' Same wait as the device read: it ends only when m_iGetConfigNetParam turns
-                ' nonzero, with no time limit.
-                Do While (frmDemo.m_iGetConfigNetParam = 0)
+                ' Same wait as the device read: it ends when m_iGetConfigNetParam turns nonzero
+                ' or m_iTimeOut runs out.
+                m_iTimeOut = 20
+                Do While (frmDemo.m_iGetConfigNetParam = 0) And (m_iTimeOut <> 0)
                     System.Windows.Forms.Application.DoEvents()
+                    System.Threading.Thread.Sleep(1)
                 Loop
 
                 If frmDemo.m_iGetConfigNetParam <> iParamBMnet Then

@@ -416,13 +416,19 @@ Partial Public Class frmBioCfgPar
 		Dim iStat, iStat01, iLenRcv, iNum, iVal, HR, CH As Byte
 		Dim sHex As String
 		
+		' The value is narrowed to a Byte, so the box must hold a number from 0 to 255. Val
+		' ignores anything after the leading number. Any other number shows the error and sends
+		' nothing.
+		If Val(GetEditBoxCfg(iNumBox).Text) < 0 Or Val(GetEditBoxCfg(iNumBox).Text) > 255 Then
+			MsgBox(frmDemo.GetMis(482), MsgBoxStyle.Critical)
+			Exit Sub
+		End If
+		
 		' DoEvents in the wait loop lets other clicks run. Disabling the buttons first keeps a
 		' second SetConfig or SetConfigNet from starting while this one waits for its answer.
 		SetEnableButtons(False)
 		
 		iNum = iNumBox
-		' The value is narrowed to a Byte, so the box must hold a number from 0 to 255. Val
-		' ignores anything after the leading number.
 		iVal = Val(GetEditBoxCfg(iNum).Text)
 		
 		' Cleared before the send, so a confirmation that arrives during the call is not wiped
@@ -435,9 +441,12 @@ Partial Public Class frmBioCfgPar
 		End If
 		SetTextStatus("SetConfig(&H" & Hex2(iNum) & ", &H" & Hex2(iVal) & "): " & CStr(iStat))
 		
-		' Returns only once something outside this method sets m_iSetConfig to a nonzero value.
-		While frmDemo.m_iSetConfig = 0
+		' Waits only when the send succeeded (0), until something outside this method sets
+		' m_iSetConfig to a nonzero value or m_iTimeOut runs out. Both failures leave 0.
+		m_iTimeOut = 20
+		While (iStat = 0) And (frmDemo.m_iSetConfig = 0) And (m_iTimeOut <> 0)
 			System.Windows.Forms.Application.DoEvents()
+			System.Threading.Thread.Sleep(1)
 		End While
 		
 		' The reader's answer must echo the parameter number. Any other nonzero answer shows the
@@ -479,8 +488,10 @@ Partial Public Class frmBioCfgPar
 		End If
 		SetTextStatus("SetConfigNet(&H" & Hex2(iNum) & "," & sVal & "): " & CStr(iStat))
 		
-		While frmDemo.m_iSetConfigNet = 0
+		m_iTimeOut = 20
+		While (iStat = 0) And (frmDemo.m_iSetConfigNet = 0) And (m_iTimeOut <> 0)
 			System.Windows.Forms.Application.DoEvents()
+			System.Threading.Thread.Sleep(1)
 		End While
 		
 		' Compared with the remapped number, so for box 18 the reader must answer 31, not 18.

@@ -30,6 +30,11 @@ Partial Public Class frmBioCfgPar
     ''' example through Invoke.
     ''' </summary>
     Private WithEvents m_oTimer As System.Timers.Timer
+    ''' <summary>
+    ''' Counted down once per 100 ms tick of m_oTimer. Each wait for the terminal's answer starts
+    ''' it at 20, so an answer that never comes ends the wait after about 2 s.
+    ''' </summary>
+    Private m_iTimeOut As Short
     '------------------------------------------------
     '- Constantes de Paramétros de Configuracion
     Private Const MAX_PAR_CFG As Short = 42

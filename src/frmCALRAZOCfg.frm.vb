@@ -343,11 +343,17 @@ Partial Class frmCALRAZOCfg
     Private Sub SetCfg(ByVal iNumBox As Byte)
         Dim aEnvio(2) As Byte
 
+        ' CByte throws if the box value is below 0 or above 255, for example "&H100" or "300",
+        ' so such a value shows the error and sends nothing.
+        If Val(GetEditBoxCfg(iNumBox).Text) < 0 Or Val(GetEditBoxCfg(iNumBox).Text) > 255 Then
+            MsgBox(frmDemo.GetMis(336), MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
         SetEnableButtons(False)
 
         m_iTimeOut = 10
         aEnvio(1) = iNumBox
-        ' CByte throws if the box value is below 0 or above 255, for example "&H100" or "300".
         aEnvio(2) = CByte(Val(GetEditBoxCfg(iNumBox).Text))
         frmDemo.m_iSetCfgPar = 0
         ' DoEvents lets queued window messages run during the wait. The buttons are disabled
@@ -591,9 +597,9 @@ MError:
             ' An S1 record is "S1", a two-digit hex byte count, a four-digit hex address, the
             ' data and a one-byte checksum. The count covers the two address bytes and the
             ' checksum, hence the minus 3. For example, "S113..." gives &H13 = 19, so 16 data
-            ' bytes, which are 32 hex characters from column 9. Records whose first 32 data
-            ' characters are all F are skipped.
-            If Mid(sDataLine, 1, 2) = "S1" And Mid(sDataLine, 9, 32) <> "FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF" Then
+            ' bytes, which are 32 hex characters from column 9. As in Verificar, only records
+            ' whose data is exactly 16 FF bytes are skipped: count 13 and those 32 characters F.
+            If Mid(sDataLine, 1, 2) = "S1" And (Mid(sDataLine, 3, 2) <> "13" Or Mid(sDataLine, 9, 32) <> "FFFFFFFFFFFFFFFFFFFFFFFFFFFFFFFF") Then
                 Dim iLonData As Short = CShort(Val("&H" & Mid(sDataLine, 3, 2)) - 3)
                 Dim sAddress As String = Mid(sDataLine, 5, 4)
                 Dim sData As String = Mid(sDataLine, 9, iLonData * 2)
@@ -622,6 +628,9 @@ MError:
                 End If
             End If
         End While
+
+        ' With no record written, Grabar is still &HFF and the error is shown.
+        If Grabar <> 0 Then GoTo ErrSub
 
         FileClose(iFiNum)
 

@@ -53,6 +53,8 @@ Partial Friend Class frmCALRAZOCfg
 
             End If
             SetEnableButtons(True)
+            ' 254 has no configuration to write, so the write button stays off.
+            If frmDemo.m_iGetCfgPar = 254 Then cmdWriteCfgRF.Enabled = False
             Exit Sub
         Else
 ErrorCom:

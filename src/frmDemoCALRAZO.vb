@@ -175,6 +175,9 @@ Partial Friend Class frmDemoCALRAZO
     Public WithEvents BioNET As KNet.BioNet
 
     Private WithEvents m_oTimer As System.Timers.Timer
+    ' Taken by the receive handlers and the timer, which run on different threads and share
+    ' m_sDataCom and m_ucKP2_Timeout.
+    Private m_oRxLock As New Object
 
     Public codigo_textbox As String
 
@@ -800,9 +803,15 @@ CommonExit:
         Select Case Mid(sTrama, 3, 2)
             Case "90"
                 ' Characters 3 to 10 of the argument hex are argument bytes 2 to 5, so the first
-                ' argument byte is skipped. The length 8 must match Mid(strLine, 14, 8) in
-                ' AddInfoLine.
-                sText = "Tarjeta: " & Mid(sArg01, 3, 8)
+                ' argument byte is skipped. When NA 7, 10 or 13 includes the ATQA in bytes 2 and
+                ' 3, the UID starts at byte 4 (characters 7 to 14), as in OnRxGeneric. The length
+                ' 8 must match Mid(strLine, 14, 8) in AddInfoLine.
+                Select Case Mid(sTrama, 5, 2)
+                    Case "07", "0A", "0D"
+                        sText = "Tarjeta: " & Mid(sArg01, 7, 8)
+                    Case Else
+                        sText = "Tarjeta: " & Mid(sArg01, 3, 8)
+                End Select
             Case "FE"
                 sText = "FrameError"
         End Select
@@ -817,9 +826,11 @@ CommonExit:
         ' Input is used only while the port type is PORT_COM. Bytes arriving before a successful
         ' connect or after closing are dropped.
         If m_iPortType = PORT_COM Then
-            For iLoop = 1 To Len(sData)
-                Call OnRxChar(Mid(sData, iLoop, 1))
-            Next
+            SyncLock m_oRxLock
+                For iLoop = 1 To Len(sData)
+                    Call OnRxChar(Mid(sData, iLoop, 1))
+                Next
+            End SyncLock
         End If
     End Sub
 
@@ -829,9 +840,11 @@ CommonExit:
 
         If m_iPortType = PORT_TCP Then
             'Process received message
-            For iLoop = 1 To Len(sData)
-                Call OnRxChar(Mid(sData, iLoop, 1))
-            Next iLoop
+            SyncLock m_oRxLock
+                For iLoop = 1 To Len(sData)
+                    Call OnRxChar(Mid(sData, iLoop, 1))
+                Next iLoop
+            End SyncLock
         End If
     End Sub
 
@@ -1226,11 +1239,12 @@ CommonExit:
             Call EnableButtons()
 
             ' Only a card line puts the number here: ">>> " (4) plus "Tarjeta: " (9) is 13
-            ' characters, so the eight hex digits start at 14. Every other line routed through
-            ' AddInfoLine also overwrites num_tarjeta and captura with whatever sits at that
-            ' position, or with "" if the line is shorter.
-            num_tarjeta.Text = Mid(strLine, 14, 8)
-            captura = num_tarjeta.Text
+            ' characters, so the eight hex digits start at 14. Other lines leave num_tarjeta and
+            ' captura as they are.
+            If Mid(strLine, 1, 13) = ">>> Tarjeta: " Then
+                num_tarjeta.Text = Mid(strLine, 14, 8)
+                captura = num_tarjeta.Text
+            End If
 
         End If
 
@@ -1365,15 +1379,17 @@ CommonExit:
 
         ' A partial frame gets 5 ticks. On the following tick, whatever is buffered, complete or
         ' not, is logged raw and discarded.
-        If m_ucKP2_Timeout <> 0 Then
-            m_ucKP2_Timeout = m_ucKP2_Timeout - 1
-        Else
-            If m_sDataCom <> "" Then
-                sText = ">>> " + m_sDataCom
-                Call AddInfoLine(sText)
+        SyncLock m_oRxLock
+            If m_ucKP2_Timeout <> 0 Then
+                m_ucKP2_Timeout = m_ucKP2_Timeout - 1
+            Else
+                If m_sDataCom <> "" Then
+                    sText = ">>> " + m_sDataCom
+                    Call AddInfoLine(sText)
+                End If
+                m_sDataCom = ""
             End If
-            m_sDataCom = ""
-        End If
+        End SyncLock
 
 
     End Sub

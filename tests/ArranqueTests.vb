@@ -40,6 +40,16 @@ Public Class ArranqueTests
                     Assert.Equal({"Polideportivo Municipal"}, oCont.Mensajes)
                 End Using
             End Sub)
+
+        ' Another installation's code gives that installation's name, and the query leaves the
+        ' database free for a writer.
+        Assert.Equal("Piscina Cubierta", Nombre_Instalacion(2))
+        Using oCn As New SqliteConnection("Data Source=" & sDb & ";Default Timeout=1")
+            oCn.Open()
+            Using oCmd As New SqliteCommand("UPDATE INSTALACIONES SET Nombre = Nombre", oCn)
+                oCmd.ExecuteNonQuery()
+            End Using
+        End Using
     End Sub
 
 End Class

@@ -15,6 +15,8 @@ Public Class LectorTests
                 Sub(oForm)
                     oForm.cmdOpenCOM.PerformClick()
                     Assert.Contains("OpenPortCOM: OK", Lineas(oForm))
+                    ' A line that is not a card leaves Numero Tarjeta as it was.
+                    Assert.Equal("", oForm.num_tarjeta.Text)
 
                     oLinea.Enviar(DEADBEEF)
                     Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "DEADBEEF"))
@@ -22,6 +24,10 @@ Public Class LectorTests
 
                     oLinea.Enviar(C12345678)
                     Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "12345678"))
+
+                    ' NA 07: the ATQA (00 04) comes before the card.
+                    oLinea.Enviar(2, &H90, 7, &HA4, 0, 4, &HDE, &HAD, &HBE, &HEF, &H77, 3)
+                    Assert.True(Esperar(Function() oForm.num_tarjeta.Text = "DEADBEEF"))
                 End Sub)
         End Using
     End Sub

@@ -21,6 +21,10 @@ Namespace Oracle.DataAccess.Client
             m_oSqlite = New SqliteConnection("Data Source=" & sFile & ";FailIfMissing=True")
             m_oSqlite.Open()
         End Sub
+
+        Public Sub Close()
+            m_oSqlite.Close()
+        End Sub
     End Class
 
     Public Class OracleParameterCollection
@@ -64,6 +68,10 @@ Namespace Oracle.DataAccess.Client
         Public Function Read() As Boolean
             Return m_oReader.Read()
         End Function
+
+        Public Sub Close()
+            m_oReader.Close()
+        End Sub
 
         Default Public ReadOnly Property Item(ByVal sName As String) As Object
             Get
