@@ -33,7 +33,7 @@ Partial Public Class frmBioCfgPar
     Public WithEvents cmdFacCfgNet As System.Windows.Forms.Button
     Public WithEvents cmdApplyCfg As System.Windows.Forms.Button
 
-    Private Sub frmDemoConfig_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBioCfgPar_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         '=========================================================
         frmDemo = My.Forms.frmDemoCALRAZO
         '=========================================================
@@ -63,7 +63,7 @@ Partial Public Class frmBioCfgPar
         ' EnableButtons runs again after IniMis so the button state matches once setup is done.
         EnableButtons()
     End Sub
-    Private Sub frmCfgPar_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBioCfgPar_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         '*********************************************************
         ' 06-01-2009 : se añade esta linea ya que da error a veces 
         '---------------------------------------------------------

@@ -44,7 +44,7 @@ Partial Class frmCALRAZOCfg
     Private m_oToolTip As System.Windows.Forms.ToolTip
     Private WithEvents m_oTimer As System.Timers.Timer
 
-    Private Sub frmConfig_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmCALRAZOCfg_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         frmDemo = My.Forms.frmDemoCALRAZO
 
         ' The timer runs for the form's whole life, and Elapsed only counts down while
@@ -73,7 +73,7 @@ Partial Class frmCALRAZOCfg
         SetEnableButtons(True)
     End Sub
 
-    Private Sub frmConfig_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmCALRAZOCfg_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
         m_oToolTip = Nothing
     End Sub
 
@@ -488,7 +488,7 @@ MError:
         SetEnableButtons(False)
 
         aEnvio(1) = TRMLib.eCmd.eCmdWINT
-        dlg.InitialDirectory = frmDemo.m_iInitialDir
+        dlg.InitialDirectory = frmDemo.m_sInitialDir
         dlg.Filter = "Ficheros s19 (*.s19)|*.s19|Todos los ficheros (*.*)|*.*"
         dlg.FilterIndex = 1
         dlg.CheckFileExists = True
@@ -498,7 +498,7 @@ MError:
             m_sPerFile = dlg.FileName
             ' This keeps the folder, including the trailing backslash, for the next dialog. A
             ' name with no backslash gives "".
-            frmDemo.m_iInitialDir = Mid(m_sPerFile, 1, InStrRev(m_sPerFile, "\"))
+            frmDemo.m_sInitialDir = Mid(m_sPerFile, 1, InStrRev(m_sPerFile, "\"))
         Else
             m_sPerFile = ""
         End If

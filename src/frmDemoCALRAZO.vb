@@ -162,7 +162,7 @@ Partial Friend Class frmDemoCALRAZO
     Public m_bUseBioNet As Boolean
     Public m_iTipHard As Byte
     Public captura As String = ""
-    Public m_iInitialDir As String
+    Public m_sInitialDir As String
     Const TIP_NONE As Integer = 0
     Const TIP_BIOMAX2 As Integer = 1
     Const TIP_KBIO2_ON As Integer = 2
@@ -199,7 +199,7 @@ Partial Friend Class frmDemoCALRAZO
         'Create Serial port object
         m_oSerialCom = New SerialCom
 
-        m_iInitialDir = My.Application.Info.DirectoryPath
+        m_sInitialDir = My.Application.Info.DirectoryPath
 
         'Buttons to manage protocols
         m_iExeBucle = AUTORUN_NO
@@ -1622,7 +1622,7 @@ CommonExit:
 
 
 
-    Private Sub text_apertura_2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cod_usuario.Leave
+    Private Sub cod_usuario_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cod_usuario.Leave
 
 
         Try
@@ -1673,7 +1673,7 @@ CommonExit:
 
         ' This is stored before validation, even when validation then fails.
         codigo_textbox = cod_usuario.Text
-        Dim tarjeta_nueva As Integer
+        Dim confirmacion As Integer
         'Validacion
 
 
@@ -1692,10 +1692,10 @@ CommonExit:
             ' replaced.
             If Comprobar_Abonado(abonado) = True Then
 
-                tarjeta_nueva = MessageBox.Show("El abonado con número de sócio " + CStr(abonado) + " ya tiene un llavero asignado, ¿Desea continuar con la operación?", "¡Atención!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
+                confirmacion = MessageBox.Show("El abonado con número de sócio " + CStr(abonado) + " ya tiene un llavero asignado, ¿Desea continuar con la operación?", "¡Atención!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
 
                 ' Cancel clears all three fields and leaves the database untouched.
-                If tarjeta_nueva = DialogResult.Cancel Then
+                If confirmacion = DialogResult.Cancel Then
 
                     num_tarjeta.Text = ""
                     cod_usuario.Text = ""
@@ -1737,9 +1737,9 @@ CommonExit:
                 ' needs confirmation.
                 If Comprobar_tarjeta(nueva_tarjeta, gnINSTALACION, abonado) = True Then
 
-                    tarjeta_nueva = MessageBox.Show("La tarjeta " + CStr(nueva_tarjeta) + " ya tiene un socio asignado, ¿Desea continuar con la operación?", "¡Atención!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
+                    confirmacion = MessageBox.Show("La tarjeta " + CStr(nueva_tarjeta) + " ya tiene un socio asignado, ¿Desea continuar con la operación?", "¡Atención!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
 
-                    If tarjeta_nueva = DialogResult.Cancel Then
+                    If confirmacion = DialogResult.Cancel Then
 
                         num_tarjeta.Text = ""
                         cod_usuario.Text = ""
