@@ -85,7 +85,6 @@ Partial Public Class frmBioCfgPar
         Dim BioIP_0 As Byte
         Dim BioIP_1 As Byte
         Dim iParam As Short
-        Dim sStat As String
         Dim sVal As String
         '---------------------------------------------------------
         SetEnableButtons(False)
@@ -219,7 +218,6 @@ ErrOnGetCfg:
 
         Dim iParam As Short
         Dim iParamBMnet As Byte
-        Dim sStat As String
         Dim b(6) As Byte
         '---------------------------------------------------------
         SetEnableButtons(False)

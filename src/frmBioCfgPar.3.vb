@@ -413,8 +413,7 @@ Partial Public Class frmBioCfgPar
 	''' iNumBox is both the box number and the parameter number sent.
 	''' </summary>
 	Private Sub SetCfg(ByVal iNumBox As Byte)
-		Dim iStat, iStat01, iLenRcv, iNum, iVal, HR, CH As Byte
-		Dim sHex As String
+		Dim iStat, iNum, iVal, HR, CH As Byte
 		
 		' The value is narrowed to a Byte, so the box must hold a number from 0 to 255. Val
 		' ignores anything after the leading number. Any other number shows the error and sends
@@ -466,8 +465,8 @@ Partial Public Class frmBioCfgPar
 	''' the parameter number differ for boxes 17 and 18.
 	''' </summary>
 	Private Sub SetNet(ByVal iNumBox As Integer)
-		Dim iStat, iStat01, iLenRcv, iNum, HR, CH, iStart As Byte
-		Dim sVal, sVal01, sHex As String
+		Dim iStat, iNum, HR, CH As Byte
+		Dim sVal As String
 		
 		sVal = ""
 		SetEnableButtons(False)

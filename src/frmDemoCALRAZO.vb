@@ -193,7 +193,7 @@ Partial Friend Class frmDemoCALRAZO
         'Init me.timer control. Set 100 ms of period and enabled
         m_oTimer = New System.Timers.Timer()
         ' Every timeout in this form is counted in these 100 ms ticks.
-        m_oTimer.Interval = CDbl(100)
+        m_oTimer.Interval = 100
         m_oTimer.Enabled = True
 
         'Create Serial port object
@@ -275,7 +275,7 @@ Partial Friend Class frmDemoCALRAZO
         If m_iPortType = PORT_NONE Then
             ' The port number goes first, so Connect receives "5,9600,n,8,1". If a port is already
             ' open, this is skipped and iRet stays 0, so the status reads OK.
-            iRet = GEN_OpenCom(5, LTrim("9600,n,8,1"))
+            iRet = GEN_OpenCom(5, "9600,n,8,1")
         End If
 
         'Init type of password
@@ -505,7 +505,6 @@ ErrTrap:
 
         Dim arrTrama(17) As Byte
         Dim iRet As Byte
-        Dim bRet As Boolean
 
         ExeAutoLoop = 0
 
@@ -719,7 +718,6 @@ CommonExit:
 
     Private Function SelectCard() As Byte
 
-        Dim iRet As Short
         Dim arrTrama(17) As Byte
 
         'Select
@@ -759,7 +757,6 @@ CommonExit:
 
     Private Function Halt() As Byte
 
-        Dim iRet As Short
         Dim arrTrama(17) As Byte
 
         'Halt
@@ -916,8 +913,6 @@ CommonExit:
         Dim bArg01() As Byte
         Dim lLenNA As Byte, lLenOpC As Byte
         Dim sCRC As String
-        Dim bStaSta As Byte
-        Dim sPar As String
         Dim i As Short
 
         RebTrama = 0
@@ -979,7 +974,6 @@ CommonExit:
 
         Dim iIndex As Byte
         Dim iRet As Byte
-        Dim sText As String
 
         iRet = 0
 
@@ -1294,10 +1288,8 @@ CommonExit:
 
         Dim iCRC As Short
         Dim indice As Short
-        Dim lLen As Short
 
         iCRC = 0
-        lLen = Len(sTrama)
         For indice = 1 To Len(sTrama) Step 2
             ' This is a byte sum modulo 256. For example, "9001AB" is 0x90 + 0x01 + 0xAB = 0x13C,
             ' which gives 0x3C.
@@ -1692,7 +1684,7 @@ CommonExit:
             ' replaced.
             If Comprobar_Abonado(abonado) = True Then
 
-                confirmacion = MessageBox.Show("El abonado con número de sócio " + CStr(abonado) + " ya tiene un llavero asignado, ¿Desea continuar con la operación?", "¡Atención!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
+                confirmacion = MessageBox.Show("El abonado con número de sócio " + abonado + " ya tiene un llavero asignado, ¿Desea continuar con la operación?", "¡Atención!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
 
                 ' Cancel clears all three fields and leaves the database untouched.
                 If confirmacion = DialogResult.Cancel Then
@@ -1737,7 +1729,7 @@ CommonExit:
                 ' needs confirmation.
                 If Comprobar_tarjeta(nueva_tarjeta, gnINSTALACION, abonado) = True Then
 
-                    confirmacion = MessageBox.Show("La tarjeta " + CStr(nueva_tarjeta) + " ya tiene un socio asignado, ¿Desea continuar con la operación?", "¡Atención!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
+                    confirmacion = MessageBox.Show("La tarjeta " + nueva_tarjeta + " ya tiene un socio asignado, ¿Desea continuar con la operación?", "¡Atención!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
 
                     If confirmacion = DialogResult.Cancel Then
 
