@@ -92,7 +92,7 @@ Partial Public Class frmBioCfgPar
         lInfoEquip.Text = "----"
         ' All 42 boxes are blanked but only parameters 1 to 35 are read, so boxes 36 to 42 keep
         ' "----".
-        For iParam = 1 To 42
+        For iParam = 1 To MAX_PAR_CFG
             ShowParCfg(CByte(iParam), "----")
         Next iParam
         '---------------------------------------------------------
@@ -115,7 +115,7 @@ Partial Public Class frmBioCfgPar
         Loop
         lInfoEquip.Text = ConvVerFW(frmDemo.m_sFWVersion) & " - ver. " & frmDemo.m_sFWVersion
         '---------------------------------------------------------
-        For iParam = 1 To 35
+        For iParam = 1 To NUM_PAR_CFG
             ' Cleared before every request so the wait loop blocks until the reply for this
             ' parameter arrives or m_iTimeOut runs out.
             frmDemo.m_iGetConfigParam = 0
@@ -223,11 +223,11 @@ ErrOnGetCfg:
         SetEnableButtons(False)
         ' All 18 boxes are blanked first so a read that stops early leaves "----" in the boxes not
         ' reached.
-        For iParam = 1 To 18
+        For iParam = 1 To MAX_PAR_NET
             ShowParNet(CByte(iParam), "----")
         Next iParam
 
-        For iParam = 1 To 18
+        For iParam = 1 To NUM_PAR_NET
             ' Cleared before each request so the wait loop only ends on a fresh reply.
             frmDemo.m_iGetConfigNetParam = 0
             ' Boxes 1 to 16 ask for the same parameter number. Boxes 17 and 18 ask for 30 and 31;

@@ -32,7 +32,7 @@ Partial Public Class frmBioCfgPar
         End Select
 
         ' The window title is entry 450 for every model.
-        Text = frmDemo.GetMis(450)
+        Text = frmDemo.GetMis(INI_MIS_WIN)
 
         lParCfg_01.Text = frmDemo.GetMis(idxLabTipMand + 1)
         lParCfg_02.Text = frmDemo.GetMis(idxLabTipMand + 2)

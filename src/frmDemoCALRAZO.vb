@@ -128,7 +128,7 @@ Partial Friend Class frmDemoCALRAZO
     ''' <summary>
     ''' There are rows 0 to 6, one per loaded language, and the active row is m_iNumIdioma - 1.
     ''' </summary>
-    Dim m_sMisApli(MAX_IDIOMA - 1, 800) As String
+    Dim m_sMisApli(MAX_IDIOMA - 1, MAX_NUM_MIS) As String
 
     Dim m_iNumIdioma As Short
     ''' <summary>
@@ -1551,10 +1551,10 @@ CommonExit:
     Private Sub IniMis()
 
         Me.Text = GetMis(3)
-        cmdOpenCOM.Text = GetMis(95)
+        cmdOpenCOM.Text = GetMis(INI_MIS_CMD)
         cmdCloseCOM.Text = GetMis(100)
 
-        m_oToolTip.SetToolTip(Me.cmdOpenCOM, GetMis(130))
+        m_oToolTip.SetToolTip(Me.cmdOpenCOM, GetMis(INI_MIS_TIP_CMD))
 
 
     End Sub
