@@ -1,6 +1,6 @@
 ''' <summary>
-''' Looking up a member (job 5) and assigning the card to the member (job 6), against the
-''' member service's stand-in. Sample members of installation 1: 1001 and 1003 without a card,
+''' Looking up a member and assigning the card to the member, against the member service's
+''' stand-in. Sample members of installation 1: 1001 and 1003 without a card,
 ''' 1002 with DEADBEEF, 1004 with 12345678.
 ''' </summary>
 Public Class AbonadosTests

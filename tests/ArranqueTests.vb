@@ -1,7 +1,7 @@
 Imports Mono.Data.Sqlite
 
 ''' <summary>
-''' Start (job 1) and the installation's name (job 7).
+''' Start and the installation's name.
 ''' </summary>
 Public Class ArranqueTests
 

@@ -1,6 +1,5 @@
 ''' <summary>
-''' Card capture over the serial line: Abrir COM (job 2), a presented card (job 3) and
-''' Cerrar COM (job 4).
+''' Card capture over the serial line: Abrir COM, a presented card and Cerrar COM.
 ''' </summary>
 Public Class LectorTests
 
